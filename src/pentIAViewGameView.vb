@@ -1,0 +1,306 @@
+Imports System
+Imports System.IO
+Imports System.Windows.Forms
+
+Partial Public Class pentIAViewGameView
+
+    ''' <summary>
+    ''' Sorting reorders this table only. gameDataTable keeps file order and is reached through
+    ''' game_no.
+    ''' </summary>
+    Public gameTitleTable() As gameTitle
+    Public gameDataTable() As String
+
+    Private inStr As String
+    Private cWidth, cHeight As Integer
+    Private cColno, cRowno As Integer
+    Private elmTab As New pentIAelmtable()
+    Private wset(10) As pentIAset
+    Private wwidth, wheight As Integer          'IA Width height
+    Private animeTop As Integer
+    Private animeEnd As Integer
+    Private animeNow As Integer
+    Private printNow As Integer
+    Private tetroSelected As Boolean = False
+
+    Private _gCanvasMILO As Graphics        ' let by Interface
+    Private _gListMILO As ListBox           ' let by Interface
+
+    Private hexIAview As pentIAview
+
+    '2016/06/13
+    Public Sub New(_gCanvas As Graphics, _gList As ListBox)
+        hexIAview = New pentIAview()
+        _gCanvasMILO = _gCanvas
+        _gListMILO = _gList
+        tetroSelected = False
+    End Sub
+
+    '20166/11/15
+    Public Function checkFileAndData() As Boolean
+        Return readFileToStr()
+    End Function
+    '2016/06/13
+    Private Function readFileToStr() As Boolean
+        ' The file name comes from a resource string and the file is read as ASCII. Without the
+        ' file, the list shows a placeholder and False is returned.
+        If System.IO.File.Exists(My.Resources.pentIA_file) Then
+            inStr = My.Computer.FileSystem.ReadAllText(My.Resources.pentIA_file, System.Text.Encoding.ASCII)
+            Return setStrToTab()
+        End If
+        _gListMILO.Items.Clear()
+        _gListMILO.Items.Add("")
+        _gListMILO.Items.Add(" -----   NO DATA FILE   -----")
+        Return False
+
+    End Function
+
+    '2016/06/13
+    Private Function setStrToTab() As Boolean
+
+        Dim aaln As String()
+        Dim aComma() As String
+        Dim alnNo As Integer
+        Dim iix As Integer
+        Dim validNo As Integer = 0
+
+
+        aaln = Split(inStr, vbCrLf)
+        alnNo = aaln.Length
+        validNo = 0
+        For iix = 0 To alnNo - 1
+            ' Lines shorter than 10 characters, including the empty one after a final CRLF, are
+            ' not records.
+            If aaln(iix).Length >= 10 Then validNo = validNo + 1
+        Next iix
+        If validNo = 0 Then
+            _gListMILO.Items.Clear()
+            _gListMILO.Items.Add("")
+            _gListMILO.Items.Add(" -----   NO DATA   -----")
+            Return False
+        End If
+        ReDim gameTitleTable(validNo - 1)
+        ReDim gameDataTable(validNo - 1)
+        For iix = 0 To alnNo - 1
+            If aaln(iix).Length >= 10 Then
+                gameDataTable(iix) = aaln(iix)
+                aComma = Split(aaln(iix), ",")
+                ' Fields 0, 1, 2, 4 and 5 are used and field 3 is skipped, so each record needs at
+                ' least six comma-separated fields. game_no receives the line index.
+                gameTitleTable(iix) = New gameTitle(iix, aComma(0), aComma(1), aComma(2), aComma(4), aComma(5))
+
+                aComma.Initialize()
+            End If
+        Next
+        Call addToList()
+        Return True
+
+    End Function
+
+    '2016/06/13
+    Private Sub addToList()
+        Dim iix As Integer
+
+
+        _gListMILO.Items.Clear()
+
+        For iix = 0 To gameTitleTable.Length - 1
+            ' The list index matches the gameTitleTable index, shown with a 1-based number.
+            _gListMILO.Items.Add(CStr(iix + 1) & " " & gameTitleTable(iix).game_title & " " & CStr(gameTitleTable(iix).game_startdate))
+        Next
+        _gCanvasMILO.Clear(pentIAmondView.Canvas.BackColor)
+        ' Clearing the selection makes drawAnime and drawAnimeOnetetro do nothing until a game is
+        ' chosen again.
+        tetroSelected = False
+
+    End Sub
+
+    '2016/06/15
+    Public Sub drawAnime()
+        Dim viewRect As Rectangle
+        Dim sRect As Rectangle
+        Dim iix As Integer
+        Dim bmap As Bitmap
+        Dim stetAmine As New pentIAview()
+
+        If Not tetroSelected Then Exit Sub
+
+        ' Fits the board into the canvas while keeping its shape, since a source row is 173 px
+        ' high against 100 px per column. With a 600 x 400 canvas, wwidth 6 and wheight 3, the
+        ' height would be 600/6*3*1.73 = 519 > 400, so the view becomes 462 x 400. wwidth must be
+        ' nonzero.
+        viewRect = New Rectangle(0, 0, pentIAmondView.Canvas.Width, CInt(pentIAmondView.Canvas.Width / wwidth * wheight * 1.73))
+        If pentIAmondView.Canvas.Width / wwidth * wheight * 1.73 > pentIAmondView.Canvas.Height Then
+            viewRect = New Rectangle(0, 0, CInt(pentIAmondView.Canvas.Height / (wheight * 1.73) * wwidth), pentIAmondView.Canvas.Height)
+        End If
+
+        sRect = New Rectangle(0, 0, 100 * wwidth, 173 * wheight)
+
+        ' Every placed piece is drawn in black first, as the background the replay fills in.
+        For iix = 0 To wset.Length - 1
+            If wset(iix).type = setTYPE.atSTAGE Then          ' canvas
+                Call stetAmine.drawhexIABlack(wset(iix))
+            End If
+        Next
+        bmap = stetAmine.getImage
+
+        _gCanvasMILO.Clear(pentIAmondView.Canvas.BackColor)
+        _gCanvasMILO.DrawImage(bmap, viewRect, sRect, GraphicsUnit.Pixel)
+
+        ' The replay starts at animeTop.
+        animeNow = animeTop
+
+    End Sub
+    '2016/06/15
+    '   return  true (more to go)    false(end)
+    Public Function drawAnimeOnetetro() As Boolean
+        Dim iflg As Boolean = True
+        Dim viewRect As Rectangle
+        Dim sRect As Rectangle
+        Dim stetAmine As New pentIAview()
+        Dim bmap As Bitmap
+
+        If Not tetroSelected Then
+            pentIAmondView.hexIATimer.Enabled = False
+            Return False
+        End If
+        viewRect = New Rectangle(0, 0, pentIAmondView.Canvas.Width, CInt(pentIAmondView.Canvas.Width / wwidth * wheight * 1.73))
+        If pentIAmondView.Canvas.Width / wwidth * wheight * 1.73 > pentIAmondView.Canvas.Height Then
+            viewRect = New Rectangle(0, 0, CInt(pentIAmondView.Canvas.Height / (wheight * 1.73) * wwidth), pentIAmondView.Canvas.Height)
+        End If
+
+        sRect = New Rectangle(0, 0, 100 * wwidth, 173 * wheight)
+        ' A fresh view holds only this piece, and the canvas is not cleared here, so earlier
+        ' pieces stay visible.
+        Call stetAmine.drawhexIA(wset(animeNow))
+        bmap = stetAmine.getImage
+        _gCanvasMILO.DrawImage(bmap, viewRect, sRect, GraphicsUnit.Pixel)
+
+        animeNow = animeNow + 1
+
+        ' Stops once the piece at animeEnd has been drawn.
+        If animeNow > animeEnd Then
+            pentIAmondView.hexIATimer.Enabled = False
+            iflg = False
+        End If
+
+        Return iflg
+    End Function
+
+    '2017/09/04
+    Public Sub printHexIA()
+        pentIAmondView.hexIAPrintPreviewDialog.ShowDialog()
+
+        ' All page printing runs before ShowDialog returns. Resetting here makes the next run
+        ' start at the first entry.
+        printNow = 0
+    End Sub
+    Public Function printAllHexIA(_gPrint As Graphics) As Boolean
+        '   load png file and draw it. ( canvasimage makes blue in the picLoad)
+        Dim fname() As String
+        Dim stFile As String
+        Dim attr As FileAttributes
+        Dim iixr, iixc As Integer
+
+        ' One page holds 6 rows of 5 thumbnails, 140 px apart across and 180 px down, with each
+        ' title 20 px above its image.
+        Dim thhh As Integer = 5
+        Dim rwww As Integer = 6
+        Dim printX, printY As Integer
+        Dim titleFont As New Font("メイリオ", 8, FontStyle.Regular)   ' need here
+        Dim bmap As Bitmap
+        printY = 30
+        For iixr = 0 To rwww - 1
+            printX = 60
+            For iixc = 0 To thhh - 1
+                If printNow < gameTitleTable.Length Then
+                    ' Entries print in the current sort order, and game_no finds the matching data
+                    ' line.
+                    fname = Split(gameDataTable(gameTitleTable(printNow).game_no), ",")
+
+                    ' The name comes from the ticks of the date in field 1 and is relative to the
+                    ' working directory. The file must exist when GetAttributes runs.
+                    stFile = "pentIAmond" & CStr(CDate(fname(1)).Ticks) & "S.jpg"
+                    pentIAmondView.Canvas.Visible = False               ' when begin,Now blue image
+                    Call getOne(gameTitleTable(printNow).game_no)   ' canvas clear
+                    pentIAmondView.Canvas.Visible = True               ' when begin,Now blue image
+
+                    attr = File.GetAttributes(stFile)
+                    File.SetAttributes(stFile, attr Or FileAttributes.Hidden)
+                    bmap = DirectCast(Image.FromFile(stFile), Bitmap)
+                    _gPrint.DrawString(CStr(CDate(fname(1))), titleFont, Brushes.Black, printX, printY)
+                    _gPrint.DrawImage(bmap, printX, printY + 20, bmap.Width, bmap.Height)
+                    printX = printX + 140
+                    printNow = printNow + 1
+                    ' Image.FromFile keeps the file locked until the bitmap is disposed.
+                    bmap.Dispose()
+                Else
+                    ' The entries ran out mid-page, so no page follows and the next print starts
+                    ' from the first entry.
+                    printNow = 0
+                    Return False
+                End If
+
+            Next
+            printY = printY + 180
+
+        Next
+        ' True tells the caller that another page follows.
+        If printNow < gameTitleTable.Length Then
+            Return True
+        End If
+        printNow = 0
+        Return False
+
+    End Function
+
+    '2017/09/04  Add Sub
+    Public Sub sortDateAsc()
+        Dim ipp, iqq As Integer
+        ' Each outer pass compares position ipp with every earlier entry and exchanges the two
+        ' when they are out of order. The other three sorts follow the same pattern with O(n²)
+        ' comparisons.
+        For ipp = gameTitleTable.Length - 1 To 1 Step -1
+            For iqq = ipp - 1 To 0 Step -1
+                If gameTitleTable(ipp).game_startdate < gameTitleTable(iqq).game_startdate Then
+                    gameTitleTable(iqq).Exchange(gameTitleTable(ipp))
+                End If
+            Next
+        Next
+        Call addToList()
+    End Sub
+    Public Sub sortDateDesc()
+        Dim ipp, iqq As Integer
+        For ipp = gameTitleTable.Length - 1 To 1 Step -1
+            For iqq = ipp - 1 To 0 Step -1
+                If gameTitleTable(ipp).game_startdate > gameTitleTable(iqq).game_startdate Then
+                    gameTitleTable(iqq).Exchange(gameTitleTable(ipp))
+                End If
+            Next
+        Next
+        Call addToList()
+    End Sub
+    Public Sub sortGrAsc()
+        Dim ipp, iqq As Integer
+        For ipp = gameTitleTable.Length - 1 To 1 Step -1
+            For iqq = ipp - 1 To 0 Step -1
+                If gameTitleTable(ipp).game_title < gameTitleTable(iqq).game_title Then
+                    gameTitleTable(iqq).Exchange(gameTitleTable(ipp))
+                End If
+            Next
+        Next
+        Call addToList()
+    End Sub
+    Public Sub sortGrDesc()
+        Dim ipp, iqq As Integer
+        For ipp = gameTitleTable.Length - 1 To 1 Step -1
+            For iqq = ipp - 1 To 0 Step -1
+                If gameTitleTable(ipp).game_title > gameTitleTable(iqq).game_title Then
+                    gameTitleTable(iqq).Exchange(gameTitleTable(ipp))
+                End If
+            Next
+        Next
+        Call addToList()
+    End Sub
+
+End Class

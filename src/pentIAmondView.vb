@@ -1,0 +1,96 @@
+Imports System.Drawing.Printing
+
+Public Class pentIAmondView
+    Public Shared hexIAinterface As pentIAViewIinterface
+    Private Sub heiamondView_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The canvas Graphics is made once here and handed to the interface together with the
+        ' list.
+        Dim G As Graphics = Canvas.CreateGraphics
+        Dim L As ListBox = hexIAIList
+
+        Me.Text = My.Resources.pentIA_title_for_all
+        tetroMINI_symbol.Image = My.Resources.pentiamond_symbol
+
+        hexIAinterface = New pentIAViewIinterface(G, L)
+        Try
+            ' With no usable data every control but Exit is turned off. If the check throws
+            ' instead, only the message appears and the controls keep their state.
+            If (hexIAinterface.checkFileAndData() = False) Then
+                Me.command_Animate.Enabled = False
+                Me.commnad_print.Enabled = False
+                Me.orderByDTAsc.Enabled = False
+                Me.orderByDTDesc.Enabled = False
+                Me.orderByGrAsc.Enabled = False
+                Me.orderByGrDesc.Enabled = False
+                Me.hexIAIList.Enabled = False
+            End If
+        Catch ex As Exception
+            MsgBox("hexIAinterface:" + ex.Message)
+        End Try
+
+    End Sub
+
+    Private Sub command_exit_Click(sender As Object, e As EventArgs) Handles command_exit.Click
+        hexIAinterface.acceptCommandExit()
+    End Sub
+
+    Private Sub commnad_print_Click(sender As Object, e As EventArgs) Handles commnad_print.Click
+        hexIAinterface.acceptCommandPrint()
+    End Sub
+
+    Private Sub command_Animate_Click(sender As Object, e As EventArgs) Handles command_Animate.Click
+        hexIAinterface.acceptCommandAnimate()
+
+    End Sub
+
+    Private Sub TetroMINIList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles hexIAIList.SelectedIndexChanged
+        ' SelectedIndex is -1 when the selection is cleared, and it is passed on as is.
+        Dim selectedhexIAIX As Integer = hexIAIList.SelectedIndex
+        hexIAinterface.viewPento(selectedhexIAIX)
+    End Sub
+
+    Private Sub orderByGrAsc_CheckedChanged(sender As Object, e As EventArgs) Handles orderByGrAsc.CheckedChanged
+
+        ' CheckedChanged also fires for the button being cleared, so only the newly checked one
+        ' reorders the list.
+        If (Me.orderByGrAsc.Checked = True) Then
+            hexIAinterface.orderByGrAsc()
+        End If
+    End Sub
+
+    Private Sub orderByGrDesc_CheckedChanged(sender As Object, e As EventArgs) Handles orderByGrDesc.CheckedChanged
+
+        If (Me.orderByGrDesc.Checked = True) Then
+            hexIAinterface.orderByGrDesc()
+        End If
+    End Sub
+
+    Private Sub orderByDTAsc_CheckedChanged(sender As Object, e As EventArgs) Handles orderByDTAsc.CheckedChanged
+
+        If (Me.orderByDTAsc.Checked = True) Then
+            hexIAinterface.orderByDTAsc()
+        End If
+    End Sub
+
+    Private Sub orderByDTDesc_CheckedChanged(sender As Object, e As EventArgs) Handles orderByDTDesc.CheckedChanged
+
+        If (Me.orderByDTDesc.Checked = True) Then
+            hexIAinterface.orderByDTDesc()
+        End If
+    End Sub
+
+    Private Sub TetroMINI_Timer_Tick(sender As Object, e As EventArgs)
+
+        hexIAinterface.animatePentoOne()
+    End Sub
+
+    Private Sub hexIATimer_Tick(sender As Object, e As EventArgs) Handles hexIATimer.Tick
+        hexIAinterface.animatePentoOne()
+    End Sub
+
+    Private Sub hexIAPrintDocument_PrintPage(sender As Object, e As PrintPageEventArgs) Handles hexIAPrintDocument.PrintPage
+        ' PrintPage is raised again as long as this returns True, so printAllpentIAmonds must
+        ' return False after the last page.
+        e.HasMorePages = hexIAinterface.printAllpentIAmonds(e.Graphics)
+    End Sub
+End Class
