@@ -52,6 +52,35 @@ Public Class pentIAstage
     Private wImage As Bitmap
     Private Const NOTEMP As Integer = -1
 
+    ' _map: 1-based blocked cell numbers counted row by row; _topleft 1: the top-left cell points up
+    Public Sub New(_title As String, _col As String, _row As String, _map As String, _icon As Icon, _backimage As Bitmap, _topleft As String)
+        stageTitle = _title
+        ICON = _icon
+        COLNO = _col
+        ROWNO = _row
+        ' triangles overlap by half their width: each column steps 100 px, the last one ends 100 px on
+        WIDTH = 100 * (COLNO + 1)
+        HEIGHT = 173 * ROWNO
+        stageRect = New Rectangle(0, 0, WIDTH, HEIGHT)
+
+        cellTable = New pentIAcelltable(_col, _row, _map, _topleft)
+        negCellStr = Split(_map, ",")
+        negNo = negCellStr.Length
+        ReDim stageMap(COLNO - 1, ROWNO - 1)
+
+        originalImage = New Bitmap(_backimage, WIDTH, HEIGHT)
+        stageImage = New Bitmap(WIDTH, HEIGHT)
+        wImage = New Bitmap(WIDTH, HEIGHT)
+        originalLibrary = My.Resources.vlibrary11          'every piece in the library
+        originalOutLibrary = My.Resources.vlibrary12       'taken out
+        stageLibrary = My.Resources.vlibrary11
+        imagehexIA = My.Resources.elmLine0                 'placed pieces
+        imageTemp = My.Resources.elmLine1                  'the piece in hand
+        imageBlack = My.Resources.elmLine2
+
+        initStage()
+    End Sub
+
 
     Public Sub initStage()
         Dim stIG As Graphics = Graphics.FromImage(stageImage)
