@@ -187,6 +187,76 @@ Partial Public Class pentIAViewGameView
         Return iflg
     End Function
 
+    ''' <summary>
+    ''' Shows the game of gameDataTable(ix) on the canvas, readies its replay and saves its
+    ''' thumbnail for printAllHexIA. -1, a cleared selection, leaves nothing selected.
+    ''' </summary>
+    Public Sub getOne(ix As Integer)
+        Dim aComma() As String
+        Dim order(10) As Integer
+        Dim iix, fno As Integer
+        Dim sRect As Rectangle
+        Dim thumbRect As Rectangle
+        Dim bmap, thumb As Bitmap
+        Dim stetView As New pentIAview()
+
+        tetroSelected = False
+        If ix = -1 Then Exit Sub
+
+        ' title, start, end, playing time, col, row, then eleven pieces of ten fields each
+        aComma = Split(gameDataTable(ix), ",")
+        wwidth = CInt(aComma(4))
+        wheight = CInt(aComma(5))
+        ' pentIAelm.updateDest keeps a piece inside these
+        pentIAstage.COLNO = wwidth
+        pentIAstage.ROWNO = wheight
+
+        animeEnd = -1
+        For iix = 0 To wset.Length - 1
+            fno = 6 + iix * 10
+            wset(iix) = New pentIAset(CInt(aComma(fno)), aComma(fno + 1), CInt(aComma(fno + 7)), CInt(aComma(fno + 5)), CInt(aComma(fno + 6)), 0)
+            wset(iix).CRN = New Point(CInt(aComma(fno + 2)), CInt(aComma(fno + 3)))
+            wset(iix).elm.copyElm(elmTab.ElmTable(CInt(aComma(fno + 4))))
+            wset(iix).regdate = CDate(aComma(fno + 8))
+            wset(iix).sno = CInt(aComma(fno + 9))
+            wset(iix).elm.updateDest(wset(iix).CRN)
+            order(iix) = Integer.MaxValue
+            If wset(iix).type = setTYPE.atSTAGE Then
+                order(iix) = wset(iix).sno
+                animeEnd = animeEnd + 1
+            End If
+        Next
+        ' the placed pieces come first, in the order they were placed
+        Array.Sort(order, wset)
+        animeTop = 0
+
+        sRect = New Rectangle(0, 0, 100 * wwidth, 173 * wheight)
+        stetView.initImage()
+        For iix = animeTop To animeEnd
+            Call stetView.drawhexIA(wset(iix))
+        Next
+        bmap = stetView.getImage
+        _gCanvasMILO.Clear(pentIAmondView.Canvas.BackColor)
+        _gCanvasMILO.DrawImage(bmap, fitRect(pentIAmondView.Canvas.Width, pentIAmondView.Canvas.Height), sRect, GraphicsUnit.Pixel)
+        tetroSelected = True
+
+        ' printAllHexIA gives each thumbnail 140 x 180 px, its title 20 px of them
+        thumbRect = fitRect(120, 160)
+        thumb = New Bitmap(thumbRect.Width, thumbRect.Height)
+        Graphics.FromImage(thumb).DrawImage(bmap, thumbRect, sRect, GraphicsUnit.Pixel)
+        thumb.Save("pentIAmond" & CStr(CDate(aComma(1)).Ticks) & "S.jpg", Imaging.ImageFormat.Jpeg)
+        thumb.Dispose()
+        bmap.Dispose()
+    End Sub
+
+    ' the board's shape kept inside width x height, as drawAnime fits it
+    Private Function fitRect(width As Integer, height As Integer) As Rectangle
+        If width / wwidth * wheight * 1.73 > height Then
+            Return New Rectangle(0, 0, CInt(height / (wheight * 1.73) * wwidth), height)
+        End If
+        Return New Rectangle(0, 0, width, CInt(width / wwidth * wheight * 1.73))
+    End Function
+
     '2017/09/04
     Public Sub printHexIA()
         pentIAmondView.hexIAPrintPreviewDialog.ShowDialog()
