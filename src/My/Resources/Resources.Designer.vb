@@ -134,7 +134,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to pentiamonds\file\pentIA11_00_map.html
+        '''  Looks up a localized string similar to 4,6,37,38,41,44,45
         '''</summary>
         Friend ReadOnly Property pentIA11_map() As String
             Get
@@ -190,7 +190,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to 6,10,17,29,37,38,46,55,56,60,58
+        '''  Looks up a localized string similar to 1
         '''</summary>
         Friend ReadOnly Property pentIA11_topleft() As String
             Get
@@ -218,7 +218,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to pentiamonds\file\pentIA12_00_map.html
+        '''  Looks up a localized string similar to 1,4,6,9,29,35,41
         '''</summary>
         Friend ReadOnly Property pentIA12_map() As String
             Get
@@ -274,7 +274,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to 42,48,50,54,83
+        '''  Looks up a localized string similar to 1
         '''</summary>
         Friend ReadOnly Property pentIA12_topleft() As String
             Get
@@ -302,7 +302,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to pentiamonds\file\pentIA13_00_map.html
+        '''  Looks up a localized string similar to 12,14,16,29,30,34,35
         '''</summary>
         Friend ReadOnly Property pentIA13_map() As String
             Get
@@ -358,7 +358,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to 28,30,32
+        '''  Looks up a localized string similar to 1
         '''</summary>
         Friend ReadOnly Property pentIA13_topleft() As String
             Get
@@ -386,7 +386,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to pentiamonds\file\PentIA14_00_map.html
+        '''  Looks up a localized string similar to 1,2,3,4,6,7,8,9,10,11,12,16,17,18,19,20,26,27,28,36,37,45,46,54,55,56,62,63,64,65,66,70,71,72
         '''</summary>
         Friend ReadOnly Property pentIA14_map() As String
             Get
@@ -442,7 +442,7 @@ Namespace My.Resources
         End Property
         
         '''<summary>
-        '''  Looks up a localized string similar to 0,20,24,40,46,48,64,84,50,68
+        '''  Looks up a localized string similar to 1
         '''</summary>
         Friend ReadOnly Property pentIA14_topleft() As String
             Get
