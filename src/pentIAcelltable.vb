@@ -117,9 +117,9 @@ Public Class pentIAcelltable
 
         celltype = iatypeTable(cr.X, cr.Y)
         If (celltype = iaTYPE.notused) Then
-            If ((cr.X - 1 > 0) AndAlso (iatypeTable(cr.X - 1, cr.Y) = iaTYPE.down) AndAlso ((iy + ix) < 200)) Then
+            If ((cr.X - 1 >= 0) AndAlso (iatypeTable(cr.X - 1, cr.Y) = iaTYPE.down) AndAlso ((iy + ix) < 173)) Then
                 cr.X -= 1
-            ElseIf ((cr.X - 1 > 0) AndAlso (iatypeTable(cr.X - 1, cr.Y) = iaTYPE.up)) AndAlso (iy > ix) Then
+            ElseIf ((cr.X - 1 >= 0) AndAlso (iatypeTable(cr.X - 1, cr.Y) = iaTYPE.up)) AndAlso (iy > ix) Then
                 cr.X -= 1
             End If
         ElseIf (celltype = iaTYPE.down) Then
@@ -127,7 +127,7 @@ Public Class pentIAcelltable
                 cr.X -= 1
             End If
         ElseIf (celltype = iaTYPE.up) Then
-            If ((iy + ix) < 200) Then
+            If ((iy + ix) < 173) Then
                 cr.X -= 1
             End If
         End If
