@@ -42,10 +42,11 @@ Partial Public Class pentIAViewGameView
     End Function
     '2016/06/13
     Private Function readFileToStr() As Boolean
-        ' The file name comes from a resource string and the file is read as ASCII. Without the
-        ' file, the list shows a placeholder and False is returned.
+        ' The file name comes from a resource string and the file is read as UTF-8, as pentIAinterface
+        ' writes it, so the titles keep their letters. Without the file, the list shows a placeholder
+        ' and False is returned.
         If System.IO.File.Exists(My.Resources.pentIA_file) Then
-            inStr = My.Computer.FileSystem.ReadAllText(My.Resources.pentIA_file, System.Text.Encoding.ASCII)
+            inStr = My.Computer.FileSystem.ReadAllText(My.Resources.pentIA_file, System.Text.Encoding.UTF8)
             Return setStrToTab()
         End If
         _gListMILO.Items.Clear()
