@@ -9,13 +9,16 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub TheViewerListsSortsShowsReplaysAndPrintsTheGames()
-        ' two games of board 11 as the game writes them, the second one's title and start changed
+        ' two games of board 11 as the game writes them; the file's first line is a copy of the
+        ' played one, its title and start changed and I5 and L5 placed in the other order
         playGame(R.pentIA11_title)
         Dim first As String = File.ReadAllText(R.pentIA_file)
         Dim f() As String = first.Split(","c)
         f(0) = R.pentIA12_title
         f(1) = CStr(CDate(f(1)).AddDays(-1))
-        File.AppendAllText(R.pentIA_file, String.Join(",", f))
+        f(6 + 2 * 10 + 9) = "2"
+        f(6 + 3 * 10 + 9) = "3"
+        File.WriteAllText(R.pentIA_file, String.Join(",", f) & first)
 
         ' drawn at the stage's own scale
         Dim view As pentIAmondView = Global.hexiamonds.My.MyProject.Forms.pentIAmondView
@@ -25,14 +28,15 @@ Public Class ViewerTests
         Dim viewer As New pentIAViewIinterface(Graphics.FromImage(canvas), list)
         Assert.True(viewer.checkFileAndData())
         Assert.Equal(2, list.Items.Count)
-        Assert.StartsWith("1 " & R.pentIA11_title, list.Items(0))
+        Assert.StartsWith("1 " & R.pentIA12_title, list.Items(0))
 
         viewer.orderByDTAsc()
         Assert.StartsWith("1 " & R.pentIA12_title, list.Items(0))
         viewer.orderByGrAsc()
         Assert.StartsWith("1 " & R.pentIA11_title, list.Items(0))
 
-        ' the first game: its pieces on the board, outside its shape the view's own grey
+        ' the first row, the file's second line: its pieces on the board, outside its shape the
+        ' view's own grey
         viewer.viewPento(0)
         Dim placed As Color = R.elmLine0.GetPixel(0, 0)
         Dim black As Color = R.elmLine2.GetPixel(0, 0)
