@@ -101,9 +101,10 @@ Public Class pentIAinterface
         drawImage()
     End Sub
 
-    ' x, y in the library box's pixels: each piece owns a 50 px row
+    ' x, y in the library box's pixels: each of the ten pieces owns a 50 px row, and a press below
+    ' them changes nothing
     Public Sub acceptMouseEventInLIb(x As Integer, y As Integer)
-        If gameEnd Then Exit Sub
+        If gameEnd Or y >= 10 * 50 Then Exit Sub
         currSet = hexIASetTable.selecthexIAFromLib(currSet, y \ 50 + 1)
         drawImage()
     End Sub

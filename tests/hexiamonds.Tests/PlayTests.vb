@@ -56,8 +56,10 @@ Public Class PlayTests
         Assert.Equal(inHand, canvas.GetPixel(cell.X, cell.Y))
         Assert.Equal(inLibrary, library.GetPixel(t1Row.X, t1Row.Y))
 
-        ' a point off the board moves nothing
+        ' a point off the board moves nothing, nor does a press in the library below its tenth row
         play.acceptMouseEvents("MOVE", 950, 100)
+        Assert.Equal(inHand, canvas.GetPixel(cell.X, cell.Y))
+        play.acceptMouseEventInLIb(10, 510)
         Assert.Equal(inHand, canvas.GetPixel(cell.X, cell.Y))
     End Sub
 End Class
