@@ -130,7 +130,10 @@ Partial Public Class pentIAViewGameView
         ' high against 100 px per column. With a 600 x 400 canvas, wwidth 6 and wheight 3, the
         ' height would be 600/6*3*1.73 = 519 > 400, so the view becomes 462 x 400. wwidth must be
         ' nonzero.
-        viewRect = fitRect(pentIAmondView.Canvas.Width, pentIAmondView.Canvas.Height)
+        viewRect = New Rectangle(0, 0, pentIAmondView.Canvas.Width, CInt(pentIAmondView.Canvas.Width / wwidth * wheight * 1.73))
+        If pentIAmondView.Canvas.Width / wwidth * wheight * 1.73 > pentIAmondView.Canvas.Height Then
+            viewRect = New Rectangle(0, 0, CInt(pentIAmondView.Canvas.Height / (wheight * 1.73) * wwidth), pentIAmondView.Canvas.Height)
+        End If
 
         sRect = New Rectangle(0, 0, 100 * wwidth, 173 * wheight)
 
@@ -162,7 +165,10 @@ Partial Public Class pentIAViewGameView
             pentIAmondView.hexIATimer.Enabled = False
             Return False
         End If
-        viewRect = fitRect(pentIAmondView.Canvas.Width, pentIAmondView.Canvas.Height)
+        viewRect = New Rectangle(0, 0, pentIAmondView.Canvas.Width, CInt(pentIAmondView.Canvas.Width / wwidth * wheight * 1.73))
+        If pentIAmondView.Canvas.Width / wwidth * wheight * 1.73 > pentIAmondView.Canvas.Height Then
+            viewRect = New Rectangle(0, 0, CInt(pentIAmondView.Canvas.Height / (wheight * 1.73) * wwidth), pentIAmondView.Canvas.Height)
+        End If
 
         sRect = New Rectangle(0, 0, 100 * wwidth, 173 * wheight)
         ' A fresh view holds only this piece, and the canvas is not cleared here, so earlier
@@ -244,7 +250,7 @@ Partial Public Class pentIAViewGameView
         bmap.Dispose()
     End Sub
 
-    ' the board's shape kept inside width x height
+    ' the board's shape kept inside width x height, as drawAnime fits it
     Private Function fitRect(width As Integer, height As Integer) As Rectangle
         If width / wwidth * wheight * 1.73 > height Then
             Return New Rectangle(0, 0, CInt(height / (wheight * 1.73) * wwidth), height)
