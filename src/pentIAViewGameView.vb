@@ -82,13 +82,15 @@ Partial Public Class pentIAViewGameView
         End If
         ReDim gameTitleTable(validNo - 1)
         ReDim gameDataTable(validNo - 1)
+        validNo = 0
         For iix = 0 To alnNo - 1
             If aaln(iix).Length >= 10 Then
-                gameDataTable(iix) = aaln(iix)
+                gameDataTable(validNo) = aaln(iix)
                 aComma = Split(aaln(iix), ",")
                 ' Fields 0, 1, 2, 4 and 5 are used and field 3 is skipped, so each record needs at
-                ' least six comma-separated fields. game_no receives the line index.
-                gameTitleTable(iix) = New gameTitle(iix, aComma(0), aComma(1), aComma(2), aComma(4), aComma(5))
+                ' least six comma-separated fields. game_no receives the record's index.
+                gameTitleTable(validNo) = New gameTitle(validNo, aComma(0), aComma(1), aComma(2), aComma(4), aComma(5))
+                validNo = validNo + 1
 
                 aComma.Initialize()
             End If

@@ -56,7 +56,7 @@ Public Class pentIAViewIinterface
     End Function
     '2016/06/13
     Public Sub viewPento(ix As Integer)
-        ' ix is the list's row; getOne takes the game's line in the file
+        ' ix is the list's row; getOne takes the game's record in the file
         If ix <> -1 Then ix = hexIAgameView.gameTitleTable(ix).game_no
         hexIAgameView.getOne(ix)
     End Sub

@@ -9,8 +9,8 @@ Public Class ViewerTests
 
     <Fact>
     Public Sub TheViewerListsSortsShowsReplaysAndPrintsTheGames()
-        ' two games of board 11 as the game writes them; the file's first line is a copy of the
-        ' played one, its title and start changed and I5 and L5 placed in the other order
+        ' two games of board 11 as the game writes them, after a blank line; the first is a copy
+        ' of the played one, its title and start changed and I5 and L5 placed in the other order
         playGame(R.pentIA11_title)
         Dim first As String = File.ReadAllText(R.pentIA_file)
         Dim f() As String = first.Split(","c)
@@ -18,7 +18,7 @@ Public Class ViewerTests
         f(1) = CStr(CDate(f(1)).AddDays(-1))
         f(6 + 2 * 10 + 9) = "2"
         f(6 + 3 * 10 + 9) = "3"
-        File.WriteAllText(R.pentIA_file, String.Join(",", f) & first)
+        File.WriteAllText(R.pentIA_file, vbCrLf & String.Join(",", f) & first)
 
         ' drawn at the stage's own scale
         Dim view As pentIAmondView = Global.hexiamonds.My.MyProject.Forms.pentIAmondView
@@ -35,7 +35,7 @@ Public Class ViewerTests
         viewer.orderByGrAsc()
         Assert.StartsWith("1 " & R.pentIA11_title, list.Items(0))
 
-        ' the first row, the file's second line: its pieces on the board, outside its shape the
+        ' the first row, the file's second record: its pieces on the board, outside its shape the
         ' view's own grey
         viewer.viewPento(0)
         Dim placed As Color = R.elmLine0.GetPixel(0, 0)
