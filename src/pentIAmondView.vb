@@ -7,26 +7,27 @@ Public Class pentIAmondView
         ' list.
         Dim G As Graphics = Canvas.CreateGraphics
         Dim L As ListBox = hexIAIList
+        Dim dataOK As Boolean = False
 
         Me.Text = My.Resources.pentIA_title_for_all
         tetroMINI_symbol.Image = My.Resources.pentiamond_symbol
 
         hexIAinterface = New pentIAViewIinterface(G, L)
         Try
-            ' With no usable data every control but Exit is turned off. If the check throws
-            ' instead, only the message appears and the controls keep their state.
-            If (hexIAinterface.checkFileAndData() = False) Then
-                Me.command_Animate.Enabled = False
-                Me.commnad_print.Enabled = False
-                Me.orderByDTAsc.Enabled = False
-                Me.orderByDTDesc.Enabled = False
-                Me.orderByGrAsc.Enabled = False
-                Me.orderByGrDesc.Enabled = False
-                Me.hexIAIList.Enabled = False
-            End If
+            dataOK = hexIAinterface.checkFileAndData()
         Catch ex As Exception
             MsgBox("hexIAinterface:" + ex.Message)
         End Try
+        ' With no usable data, or when the check throws, every control but Exit is turned off.
+        If (dataOK = False) Then
+            Me.command_Animate.Enabled = False
+            Me.commnad_print.Enabled = False
+            Me.orderByDTAsc.Enabled = False
+            Me.orderByDTDesc.Enabled = False
+            Me.orderByGrAsc.Enabled = False
+            Me.orderByGrDesc.Enabled = False
+            Me.hexIAIList.Enabled = False
+        End If
 
     End Sub
 
