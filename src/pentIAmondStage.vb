@@ -253,7 +253,7 @@ Public Class pentIAstage
             For iix = 0 To 5
                 ' Cells failing this test are skipped, so a piece partly off the board is drawn
                 ' only in part.
-                If tmpDest.hexIACellDest(iix).X >= 0 And tmpDest.hexIACellDest(iix).X <= COLNO And tmpDest.hexIACellDest(iix).Y >= 0 And tmpDest.hexIACellDest(iix).Y <= ROWNO Then
+                If tmpDest.hexIACellDest(iix).X >= 0 And tmpDest.hexIACellDest(iix).X < COLNO And tmpDest.hexIACellDest(iix).Y >= 0 And tmpDest.hexIACellDest(iix).Y < ROWNO Then
                     imageTemp.MakeTransparent(Color.White)
                     wG.DrawImage(imageTemp, tmpDest.hexIAImgDest(iix), tmpDest.hexIAImgSrc(iix), GraphicsUnit.Pixel)           ' preload
                 End If
