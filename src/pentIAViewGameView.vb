@@ -246,7 +246,9 @@ Partial Public Class pentIAViewGameView
         ' printAllHexIA gives each thumbnail 140 x 180 px, its title 20 px of them
         thumbRect = fitRect(120, 160)
         thumb = New Bitmap(thumbRect.Width, thumbRect.Height)
-        Graphics.FromImage(thumb).DrawImage(bmap, thumbRect, sRect, GraphicsUnit.Pixel)
+        Using thumbG As Graphics = Graphics.FromImage(thumb)
+            thumbG.DrawImage(bmap, thumbRect, sRect, GraphicsUnit.Pixel)
+        End Using
         thumb.Save("pentIAmond" & CStr(CDate(aComma(1)).Ticks) & "S.jpg", Imaging.ImageFormat.Jpeg)
         thumb.Dispose()
         bmap.Dispose()
@@ -311,6 +313,7 @@ Partial Public Class pentIAViewGameView
                     ' The entries ran out mid-page, so no page follows and the next print starts
                     ' from the first entry.
                     printNow = 0
+                    titleFont.Dispose()
                     Return False
                 End If
 
@@ -318,6 +321,7 @@ Partial Public Class pentIAViewGameView
             printY = printY + 180
 
         Next
+        titleFont.Dispose()
         ' True tells the caller that another page follows.
         If printNow < gameTitleTable.Length Then
             Return True

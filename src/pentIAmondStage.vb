@@ -107,6 +107,8 @@ Public Class pentIAstage
         End If
         ' Only stageRect is restored from originalImage, which wipes every piece drawn there.
         stIG.DrawImage(originalImage, stageRect, stageRect, GraphicsUnit.Pixel)
+        stIG.Dispose()
+        libG.Dispose()
         ' Reloading the resource puts every piece back into the library view.
         stageLibrary = My.Resources.vlibrary11          'library for hexIA
 
@@ -118,6 +120,7 @@ Public Class pentIAstage
     Public Sub resetLibrary(currsethexIA As pentIAset)
         Dim libG As Graphics = Graphics.FromImage(stageLibrary)
         libG.DrawImage(originalOutLibrary, currsethexIA.hexIARect, currsethexIA.hexIARect, GraphicsUnit.Pixel)
+        libG.Dispose()
     End Sub
 
     Public Sub setValues(cWidth As Integer, cHeight As Integer)
@@ -187,6 +190,8 @@ Public Class pentIAstage
         Next
 
         libG.DrawImage(originalOutLibrary, currsethexIA.hexIARect, currsethexIA.hexIARect, GraphicsUnit.Pixel)           ' del from lib
+        stIG.Dispose()
+        libG.Dispose()
     End Sub
     ''' <summary>
     ''' This reverses sethexIA. It paints the six cells black, sets them back to 0, and restores the
@@ -209,6 +214,8 @@ Public Class pentIAstage
 
 
         libG.DrawImage(originalLibrary, sethexIA.hexIARect, sethexIA.hexIARect, GraphicsUnit.Pixel)              ' add to lib 
+        stIG.Dispose()
+        libG.Dispose()
 
     End Sub
 
@@ -262,6 +269,7 @@ Public Class pentIAstage
 
         ' Scales the stageRect part of the composite into canvasRect, which setValues sizes.
         gCanvas.DrawImage(wImage, canvasRect, stageRect, GraphicsUnit.Pixel)
+        wG.Dispose()
     End Sub
 
     ''' <summary>

@@ -16,6 +16,7 @@ Public Class pentIAview
 
         'Initial
         canvasG.Clear(Color.DarkGray)
+        canvasG.Dispose()
     End Sub
 
     '2016/06/10
@@ -27,6 +28,7 @@ Public Class pentIAview
         For iix = 0 To 5
             canvasG.DrawImage(imagehexIA, _drawSet.elm.hexIAImgDest(iix), _drawSet.elm.hexIAImgSrc(iix), GraphicsUnit.Pixel)
         Next
+        canvasG.Dispose()
 
     End Sub
     '2016/06/10  CheckPattern has black image
@@ -37,6 +39,7 @@ Public Class pentIAview
         For iix = 0 To 5
             canvasG.DrawImage(imagehexIAB, _drawSet.elm.hexIAImgDest(iix), _drawSet.elm.hexIAImgSrc(iix), GraphicsUnit.Pixel)
         Next
+        canvasG.Dispose()
 
     End Sub
     Public Function getImage() As Bitmap
