@@ -23,16 +23,16 @@ Partial Public Class pentIAViewGameView
     Private printNow As Integer
     Private tetroSelected As Boolean = False
 
-    Private _gCanvasMILO As Graphics        ' let by Interface
-    Private _gListMILO As ListBox           ' let by Interface
+    Private gCanvas As Graphics        ' let by Interface
+    Private gList As ListBox           ' let by Interface
 
     Private hexIAview As pentIAview
 
     '2016/06/13
     Public Sub New(_gCanvas As Graphics, _gList As ListBox)
         hexIAview = New pentIAview()
-        _gCanvasMILO = _gCanvas
-        _gListMILO = _gList
+        gCanvas = _gCanvas
+        gList = _gList
         tetroSelected = False
     End Sub
 
@@ -49,9 +49,9 @@ Partial Public Class pentIAViewGameView
             inStr = My.Computer.FileSystem.ReadAllText(My.Resources.pentIA_file, System.Text.Encoding.UTF8)
             Return setStrToTab()
         End If
-        _gListMILO.Items.Clear()
-        _gListMILO.Items.Add("")
-        _gListMILO.Items.Add(" -----   NO DATA FILE   -----")
+        gList.Items.Clear()
+        gList.Items.Add("")
+        gList.Items.Add(" -----   NO DATA FILE   -----")
         Return False
 
     End Function
@@ -75,9 +75,9 @@ Partial Public Class pentIAViewGameView
             If aaln(iix).Length >= 10 Then validNo = validNo + 1
         Next iix
         If validNo = 0 Then
-            _gListMILO.Items.Clear()
-            _gListMILO.Items.Add("")
-            _gListMILO.Items.Add(" -----   NO DATA   -----")
+            gList.Items.Clear()
+            gList.Items.Add("")
+            gList.Items.Add(" -----   NO DATA   -----")
             Return False
         End If
         ReDim gameTitleTable(validNo - 1)
@@ -105,13 +105,13 @@ Partial Public Class pentIAViewGameView
         Dim iix As Integer
 
 
-        _gListMILO.Items.Clear()
+        gList.Items.Clear()
 
         For iix = 0 To gameTitleTable.Length - 1
             ' The list index matches the gameTitleTable index, shown with a 1-based number.
-            _gListMILO.Items.Add(CStr(iix + 1) & " " & gameTitleTable(iix).game_title & " " & CStr(gameTitleTable(iix).game_startdate))
+            gList.Items.Add(CStr(iix + 1) & " " & gameTitleTable(iix).game_title & " " & CStr(gameTitleTable(iix).game_startdate))
         Next
-        _gCanvasMILO.Clear(pentIAmondView.Canvas.BackColor)
+        gCanvas.Clear(pentIAmondView.Canvas.BackColor)
         ' Clearing the selection makes drawAnime and drawAnimeOnetetro do nothing until a game is
         ' chosen again.
         tetroSelected = False
@@ -124,7 +124,7 @@ Partial Public Class pentIAViewGameView
         Dim sRect As Rectangle
         Dim iix As Integer
         Dim bmap As Bitmap
-        Dim stetAmine As New pentIAview()
+        Dim animeView As New pentIAview()
 
         If Not tetroSelected Then Exit Sub
 
@@ -142,13 +142,13 @@ Partial Public Class pentIAViewGameView
         ' Every placed piece is drawn in black first, as the background the replay fills in.
         For iix = 0 To wset.Length - 1
             If wset(iix).type = setTYPE.atSTAGE Then          ' canvas
-                Call stetAmine.drawhexIABlack(wset(iix))
+                Call animeView.drawhexIABlack(wset(iix))
             End If
         Next
-        bmap = stetAmine.getImage
+        bmap = animeView.getImage
 
-        _gCanvasMILO.Clear(pentIAmondView.Canvas.BackColor)
-        _gCanvasMILO.DrawImage(bmap, viewRect, sRect, GraphicsUnit.Pixel)
+        gCanvas.Clear(pentIAmondView.Canvas.BackColor)
+        gCanvas.DrawImage(bmap, viewRect, sRect, GraphicsUnit.Pixel)
 
         ' The replay starts at animeTop.
         animeNow = animeTop
@@ -160,7 +160,7 @@ Partial Public Class pentIAViewGameView
         Dim iflg As Boolean = True
         Dim viewRect As Rectangle
         Dim sRect As Rectangle
-        Dim stetAmine As New pentIAview()
+        Dim animeView As New pentIAview()
         Dim bmap As Bitmap
 
         If Not tetroSelected Then
@@ -175,9 +175,9 @@ Partial Public Class pentIAViewGameView
         sRect = New Rectangle(0, 0, 100 * wwidth, 173 * wheight)
         ' A fresh view holds only this piece, and the canvas is not cleared here, so earlier
         ' pieces stay visible.
-        Call stetAmine.drawhexIA(wset(animeNow))
-        bmap = stetAmine.getImage
-        _gCanvasMILO.DrawImage(bmap, viewRect, sRect, GraphicsUnit.Pixel)
+        Call animeView.drawhexIA(wset(animeNow))
+        bmap = animeView.getImage
+        gCanvas.DrawImage(bmap, viewRect, sRect, GraphicsUnit.Pixel)
 
         animeNow = animeNow + 1
 
@@ -201,7 +201,7 @@ Partial Public Class pentIAViewGameView
         Dim sRect As Rectangle
         Dim thumbRect As Rectangle
         Dim bmap, thumb As Bitmap
-        Dim stetView As New pentIAview()
+        Dim gameView As New pentIAview()
 
         tetroSelected = False
         If ix = -1 Then Exit Sub
@@ -234,13 +234,13 @@ Partial Public Class pentIAViewGameView
         animeTop = 0
 
         sRect = New Rectangle(0, 0, 100 * wwidth, 173 * wheight)
-        stetView.initImage()
+        gameView.initImage()
         For iix = animeTop To animeEnd
-            Call stetView.drawhexIA(wset(iix))
+            Call gameView.drawhexIA(wset(iix))
         Next
-        bmap = stetView.getImage
-        _gCanvasMILO.Clear(pentIAmondView.Canvas.BackColor)
-        _gCanvasMILO.DrawImage(bmap, fitRect(pentIAmondView.Canvas.Width, pentIAmondView.Canvas.Height), sRect, GraphicsUnit.Pixel)
+        bmap = gameView.getImage
+        gCanvas.Clear(pentIAmondView.Canvas.BackColor)
+        gCanvas.DrawImage(bmap, fitRect(pentIAmondView.Canvas.Width, pentIAmondView.Canvas.Height), sRect, GraphicsUnit.Pixel)
         tetroSelected = True
 
         ' printAllHexIA gives each thumbnail 140 x 180 px, its title 20 px of them
@@ -272,30 +272,30 @@ Partial Public Class pentIAViewGameView
     End Sub
     Public Function printAllHexIA(_gPrint As Graphics) As Boolean
         '   load png file and draw it. ( canvasimage makes blue in the picLoad)
-        Dim fname() As String
+        Dim aComma() As String
         Dim stFile As String
         Dim attr As FileAttributes
         Dim iixr, iixc As Integer
 
         ' One page holds 6 rows of 5 thumbnails, 140 px apart across and 180 px down, with each
         ' title 20 px above its image.
-        Dim thhh As Integer = 5
-        Dim rwww As Integer = 6
+        Dim pageCols As Integer = 5
+        Dim pageRows As Integer = 6
         Dim printX, printY As Integer
         Dim titleFont As New Font("メイリオ", 8, FontStyle.Regular)   ' need here
         Dim bmap As Bitmap
         printY = 30
-        For iixr = 0 To rwww - 1
+        For iixr = 0 To pageRows - 1
             printX = 60
-            For iixc = 0 To thhh - 1
+            For iixc = 0 To pageCols - 1
                 If printNow < gameTitleTable.Length Then
                     ' Entries print in the current sort order, and game_no finds the matching data
                     ' line.
-                    fname = Split(gameDataTable(gameTitleTable(printNow).game_no), ",")
+                    aComma = Split(gameDataTable(gameTitleTable(printNow).game_no), ",")
 
                     ' The name comes from the ticks of the date in field 1 and is relative to the
                     ' working directory. The file must exist when GetAttributes runs.
-                    stFile = "pentIAmond" & CStr(CDate(fname(1)).Ticks) & "S.jpg"
+                    stFile = "pentIAmond" & CStr(CDate(aComma(1)).Ticks) & "S.jpg"
                     pentIAmondView.Canvas.Visible = False               ' when begin,Now blue image
                     Call getOne(gameTitleTable(printNow).game_no)   ' canvas clear
                     pentIAmondView.Canvas.Visible = True               ' when begin,Now blue image
@@ -303,7 +303,7 @@ Partial Public Class pentIAViewGameView
                     attr = File.GetAttributes(stFile)
                     File.SetAttributes(stFile, attr Or FileAttributes.Hidden)
                     bmap = DirectCast(Image.FromFile(stFile), Bitmap)
-                    _gPrint.DrawString(CStr(CDate(fname(1))), titleFont, Brushes.Black, printX, printY)
+                    _gPrint.DrawString(CStr(CDate(aComma(1))), titleFont, Brushes.Black, printX, printY)
                     _gPrint.DrawImage(bmap, printX, printY + 20, bmap.Width, bmap.Height)
                     printX = printX + 140
                     printNow = printNow + 1
