@@ -53,9 +53,9 @@ Public Class gameTitle
 
         ' Snapshot the caller's values first, because send overwrites them; without it both
         ' objects would end up holding this instance's values.
-        Dim LameGameTitle As New gameTitle(inGameTitle)
+        Dim savedGameTitle As New gameTitle(inGameTitle)
         send(inGameTitle)
-        copy(LameGameTitle)
+        copy(savedGameTitle)
 
     End Sub
 
