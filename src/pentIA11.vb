@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class pentIA11
     Public hexIAif As pentIAinterface
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub pentIA11_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim gr1 As Graphics
         Dim gr2 As Graphics
         gr1 = Canvas.CreateGraphics
@@ -18,7 +18,7 @@ Public Class pentIA11
         hexIAif.acceptCommandEvents("NEW")
     End Sub
 
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub pentIA11_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Other keys are ignored.
         If e.KeyCode = Keys.Up Then
             hexIAif.acceptCommandEvents("UP")

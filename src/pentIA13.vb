@@ -18,7 +18,7 @@ Public Class pentIA13
         hexIAif.acceptCommandEvents("NEW")
     End Sub
 
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub pentIA13_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         ' Other keys are ignored.
         If e.KeyCode = Keys.Up Then
             hexIAif.acceptCommandEvents("UP")

@@ -26,7 +26,7 @@ Public Class pentIA14
     ''' <summary>
     ''' Only these six keys are forwarded; any other key is ignored.
     ''' </summary>
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub pentIA14_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If (e.KeyCode = Keys.Up) Then
             hexIAif.acceptCommandEvents("UP")
         ElseIf (e.KeyCode = Keys.Down) Then

@@ -32,7 +32,7 @@ Partial Class pentIAmondView
         Me.tetroMINI_symbol = New System.Windows.Forms.PictureBox()
         Me.command_Animate = New System.Windows.Forms.Button()
         Me.command_exit = New System.Windows.Forms.Button()
-        Me.commnad_print = New System.Windows.Forms.Button()
+        Me.command_print = New System.Windows.Forms.Button()
         Me.hexIAIList = New System.Windows.Forms.ListBox()
         Me.Canvas = New System.Windows.Forms.PictureBox()
         Me.hexIATimer = New System.Windows.Forms.Timer(Me.components)
@@ -109,14 +109,14 @@ Partial Class pentIAmondView
         Me.command_exit.Text = "Exit"
         Me.command_exit.UseVisualStyleBackColor = True
         '
-        'commnad_print
+        'command_print
         '
-        Me.commnad_print.Location = New System.Drawing.Point(170, 12)
-        Me.commnad_print.Name = "commnad_print"
-        Me.commnad_print.Size = New System.Drawing.Size(75, 38)
-        Me.commnad_print.TabIndex = 31
-        Me.commnad_print.Text = "Print"
-        Me.commnad_print.UseVisualStyleBackColor = True
+        Me.command_print.Location = New System.Drawing.Point(170, 12)
+        Me.command_print.Name = "command_print"
+        Me.command_print.Size = New System.Drawing.Size(75, 38)
+        Me.command_print.TabIndex = 31
+        Me.command_print.Text = "Print"
+        Me.command_print.UseVisualStyleBackColor = True
         '
         'hexIAIList
         '
@@ -169,7 +169,7 @@ Partial Class pentIAmondView
         Me.Controls.Add(Me.tetroMINI_symbol)
         Me.Controls.Add(Me.command_Animate)
         Me.Controls.Add(Me.command_exit)
-        Me.Controls.Add(Me.commnad_print)
+        Me.Controls.Add(Me.command_print)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -188,7 +188,7 @@ Partial Class pentIAmondView
     Friend WithEvents tetroMINI_symbol As System.Windows.Forms.PictureBox
     Friend WithEvents command_Animate As System.Windows.Forms.Button
     Friend WithEvents command_exit As System.Windows.Forms.Button
-    Friend WithEvents commnad_print As System.Windows.Forms.Button
+    Friend WithEvents command_print As System.Windows.Forms.Button
     Friend WithEvents hexIAIList As System.Windows.Forms.ListBox
     Friend WithEvents Canvas As System.Windows.Forms.PictureBox
     Friend WithEvents hexIATimer As System.Windows.Forms.Timer

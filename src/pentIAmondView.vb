@@ -2,7 +2,7 @@ Imports System.Drawing.Printing
 
 Public Class pentIAmondView
     Public Shared hexIAinterface As pentIAViewIinterface
-    Private Sub heiamondView_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub pentIAmondView_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The canvas Graphics is made once here and handed to the interface together with the
         ' list.
         Dim G As Graphics = Canvas.CreateGraphics
@@ -21,7 +21,7 @@ Public Class pentIAmondView
         ' With no usable data, or when the check throws, every control but Exit is turned off.
         If (dataOK = False) Then
             Me.command_Animate.Enabled = False
-            Me.commnad_print.Enabled = False
+            Me.command_print.Enabled = False
             Me.orderByDTAsc.Enabled = False
             Me.orderByDTDesc.Enabled = False
             Me.orderByGrAsc.Enabled = False
@@ -35,7 +35,7 @@ Public Class pentIAmondView
         hexIAinterface.acceptCommandExit()
     End Sub
 
-    Private Sub commnad_print_Click(sender As Object, e As EventArgs) Handles commnad_print.Click
+    Private Sub command_print_Click(sender As Object, e As EventArgs) Handles command_print.Click
         hexIAinterface.acceptCommandPrint()
     End Sub
 
