@@ -6,13 +6,12 @@ Public Class pentIAmondView
         ' The canvas Graphics is made once here and handed to the interface together with the
         ' list.
         Dim G As Graphics = Canvas.CreateGraphics
-        Dim L As ListBox = hexIAIList
         Dim dataOK As Boolean = False
 
         Me.Text = My.Resources.pentIA_title_for_all
         tetroMINI_symbol.Image = My.Resources.pentiamond_symbol
 
-        hexIAinterface = New pentIAViewIinterface(G, L)
+        hexIAinterface = New pentIAViewIinterface(G, hexIAIList)
         Try
             dataOK = hexIAinterface.checkFileAndData()
         Catch ex As Exception
@@ -46,8 +45,7 @@ Public Class pentIAmondView
 
     Private Sub TetroMINIList_SelectedIndexChanged(sender As Object, e As EventArgs) Handles hexIAIList.SelectedIndexChanged
         ' SelectedIndex is -1 when the selection is cleared, and it is passed on as is.
-        Dim selectedhexIAIX As Integer = hexIAIList.SelectedIndex
-        hexIAinterface.viewPento(selectedhexIAIX)
+        hexIAinterface.viewPento(hexIAIList.SelectedIndex)
     End Sub
 
     Private Sub orderByGrAsc_CheckedChanged(sender As Object, e As EventArgs) Handles orderByGrAsc.CheckedChanged

@@ -213,7 +213,6 @@ Public Class pentIAsettable
 
         Dim x As Integer = 0
         Dim offset As Integer = 50
-        Dim hexIA_BCol As Integer = _row
 
         ix = 0
         ' Element ranges are contiguous, each top being the previous top plus count (P5 1 to 12
