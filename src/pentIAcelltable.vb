@@ -160,7 +160,6 @@ Public Class pentIAcelltable
         ' Positions off the board read as notused, so callers can probe neighbours past the edge.
         If ((_col < 0) Or (_col >= ncol)) Then Return iaTYPE.notused
         If ((_row < 0) Or (_row >= nrow)) Then Return iaTYPE.notused
-        If (_col < 0) Then Return iaTYPE.notused
         Return iatypeTable(_col, _row)
     End Function
     Public Function getIAtype(_pointXY As Point) As iaTYPE

@@ -27,12 +27,12 @@ Public Class pentIAelm
         hexIAID = prefix   '--- alphabet value of this element: a
         ' b values are 1-based cell numbers in a six-column source grid; b = 8 gives column 1, row
         ' 1. A value of 0 would give column -1.
-        hexIACellSrc(0).X = Math.Floor((b0 - 1) Mod 6)
-        hexIACellSrc(1).X = Math.Floor((b1 - 1) Mod 6)
-        hexIACellSrc(2).X = Math.Floor((b2 - 1) Mod 6)
-        hexIACellSrc(3).X = Math.Floor((b3 - 1) Mod 6)
-        hexIACellSrc(4).X = Math.Floor((b4 - 1) Mod 6)
-        hexIACellSrc(5).X = Math.Floor((b5 - 1) Mod 6)
+        hexIACellSrc(0).X = (b0 - 1) Mod 6
+        hexIACellSrc(1).X = (b1 - 1) Mod 6
+        hexIACellSrc(2).X = (b2 - 1) Mod 6
+        hexIACellSrc(3).X = (b3 - 1) Mod 6
+        hexIACellSrc(4).X = (b4 - 1) Mod 6
+        hexIACellSrc(5).X = (b5 - 1) Mod 6
         hexIACellSrc(0).Y = Math.Floor((b0 - 1) / 6)
         hexIACellSrc(1).Y = Math.Floor((b1 - 1) / 6)
         hexIACellSrc(2).Y = Math.Floor((b2 - 1) / 6)
@@ -134,10 +134,7 @@ Public Class pentIAelm
     ''' Only the index and ID are returned, with a trailing comma, for example "0,a,".
     ''' </summary>
     Public Function getDataSTR() As String
-
-        Dim e As String = hexIAIX & "," & hexIAID & ","
-
-        Return e
+        Return hexIAIX & "," & hexIAID & ","
     End Function
 
 End Class

@@ -98,7 +98,7 @@ Public Class pentIAstage
         If Not negNo = 0 Then
             For iicb = 0 To negNo - 1
                 If negCellStr(iicb) <> "" Then
-                    icol = CInt(Math.Floor(CDec(CInt(negCellStr(iicb) - 1) Mod COLNO)))
+                    icol = CInt(negCellStr(iicb) - 1) Mod COLNO
                     irow = CInt(Math.Floor(CInt(negCellStr(iicb) - 1) / COLNO))
                     ' checkGameEnd counts blocked cells as filled, and checkCell refuses them.
                     stageMap(icol, irow) = NOTEMP
