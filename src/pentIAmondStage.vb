@@ -84,7 +84,6 @@ Public Class pentIAstage
 
     Public Sub initStage()
         Dim stIG As Graphics = Graphics.FromImage(stageImage)
-        Dim libG As Graphics = Graphics.FromImage(stageLibrary)
         Dim icol, irow As Integer
 
         'Initialization
@@ -108,7 +107,6 @@ Public Class pentIAstage
         ' Only stageRect is restored from originalImage, which wipes every piece drawn there.
         stIG.DrawImage(originalImage, stageRect, stageRect, GraphicsUnit.Pixel)
         stIG.Dispose()
-        libG.Dispose()
         ' Reloading the resource puts every piece back into the library view.
         stageLibrary = My.Resources.vlibrary11          'library for hexIA
 
@@ -199,8 +197,6 @@ Public Class pentIAstage
     ''' </summary>
     Public Sub resethexIA(sethexIA As pentIAset)
         Dim cmnDest As New pentIAelm()
-        Dim ImgSrc As New Rectangle(0, 0, 200, 173)
-        Dim ImgBL As New Rectangle(1600, 0, 200, 173)
         Dim stIG As Graphics = Graphics.FromImage(stageImage)
         Dim libG As Graphics = Graphics.FromImage(stageLibrary)
 
